@@ -8,7 +8,7 @@ Public Class frmNew
         'Open Connetion
 
         Dim ConnStr As String
-        ConnStr = "Data Source=(LocalDB)\MSSQLLocalDB;AttachDbFilename='D:\DatabasePelveNia.mdf';Integrated Security=True"
+        ConnStr = ConfigurationManager.ConnectionStrings("PelveNia").ConnectionString
 
         Dim sqlconn As New SqlConnection(ConnStr)
 
@@ -77,7 +77,7 @@ Public Class frmNew
 
     Private Sub load_combobox()
         Dim connstr As String
-        connstr = "Data Source=(LocalDB)\MSSQLLocalDB;AttachDbFilename='E:\Backup\Our Day - 10-12-2018\PelveNia\PelveNia\PelveNia\DatabasePelveNia.mdf';Integrated Security=True"
+        connstr = ConfigurationManager.ConnectionStrings("PelveNia").ConnectionString
 
         Dim sqlconn As New SqlConnection(connstr)
 
