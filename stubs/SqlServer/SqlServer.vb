@@ -1,7 +1,7 @@
 ''' <summary>
 ''' A stand-in for SQL Server, for running and testing PelveNia where no SQL Server can be had.
 ''' It keeps the data in a SQLite file and speaks just enough TDS 7.4 for what SqlClient sends:
-''' prelogin, login, a SQL batch and sp_executesql with nvarchar parameters.
+''' prelogin, login, a SQL batch and sp_executesql with nvarchar parameters (not nvarchar(max)).
 ''' Usage: SqlServer.exe port file.sql ...  (the .sql files run in order at start)
 ''' </summary>
 Public Module SqlServer
@@ -84,24 +84,10 @@ Public Module SqlServer
                     Dim index = 0
                     Do While r.BaseStream.Position < message.Length
                         Dim name = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
-                        r.ReadBytes(2) 'status, type NVARCHAR
-                        Dim maxLength = r.ReadUInt16()
-                        r.ReadBytes(5) 'collation
+                        r.ReadBytes(9) 'status, type NVARCHAR, max length, collation
                         Dim value As String = Nothing
-                        If maxLength = &HFFFF Then
-                            If r.ReadUInt64() <> UInt64.MaxValue Then
-                                Dim chunks As New MemoryStream()
-                                Dim chunk = r.ReadUInt32()
-                                Do While chunk > 0
-                                    chunks.Write(r.ReadBytes(chunk), 0, chunk)
-                                    chunk = r.ReadUInt32()
-                                Loop
-                                value = Encoding.Unicode.GetString(chunks.ToArray())
-                            End If
-                        Else
-                            Dim length = r.ReadUInt16()
-                            If length <> &HFFFF Then value = Encoding.Unicode.GetString(r.ReadBytes(length))
-                        End If
+                        Dim length = r.ReadUInt16()
+                        If length <> &HFFFF Then value = Encoding.Unicode.GetString(r.ReadBytes(length))
                         'The statement, then its declarations, then the named values.
                         If index = 0 Then cmd.CommandText = value
                         If index > 1 Then cmd.Parameters.AddWithValue(name, If(CObj(value), DBNull.Value))
@@ -127,7 +113,9 @@ Public Module SqlServer
                                 If reader.IsDBNull(i) Then
                                     w.Write(UShort.MaxValue)
                                 Else
-                                    WriteText(w, reader.GetValue(i).ToString(), 2, 2)
+                                    Dim value = Encoding.Unicode.GetBytes(reader.GetValue(i).ToString())
+                                    w.Write(CUShort(value.Length))
+                                    w.Write(value)
                                 End If
                             Next
                             rows += 1
@@ -149,10 +137,9 @@ Public Module SqlServer
         End Try
     End Sub
 
-    ''' <summary>Writes a text's length (in characters, or in bytes where unit is 2) in a 1 or 2 byte field, then the text in UTF-16LE.</summary>
-    Private Sub WriteText(w As BinaryWriter, text As String, size As Integer, Optional unit As Integer = 1)
-        Dim length = text.Length * unit
-        If size = 1 Then w.Write(CByte(length)) Else w.Write(CUShort(length))
+    ''' <summary>Writes a text's length in characters in a 1 or 2 byte field, then the text in UTF-16LE.</summary>
+    Private Sub WriteText(w As BinaryWriter, text As String, size As Integer)
+        If size = 1 Then w.Write(CByte(text.Length)) Else w.Write(CUShort(text.Length))
         w.Write(Encoding.Unicode.GetBytes(text))
     End Sub
 
