@@ -67,6 +67,8 @@ Public Class frmNew
 
         Catch ex As Exception
 
+            MessageBox.Show(ex.Message)
+
         End Try
 
     End Sub

@@ -53,6 +53,25 @@ Public Class frmNewTests
             ' Two rows match Opel, Astra, 1.6: the last one's values stay.
             Find(Of ComboBox)(form, "cmbModel").SelectedIndex = 1
             Assert.Equal({"Opel", "Astra", "third", "H3", "S3", "U3", "E3"}, Codes(form))
+
+            ' A failed lookup shows its error: the timer closes the message box that the choice opens.
+            Dim shown = False
+            Using sqlconn As New SqlConnection(ConfigurationManager.ConnectionStrings("PelveNia").ConnectionString), closer As New Timer With {.Interval = 100, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each box In Application.OpenForms.Cast(Of Form).Where(Function(open) open IsNot form).ToArray()
+                                                shown = True
+                                                box.Close()
+                                            Next
+                                        End Sub
+                sqlconn.Open()
+                Call New SqlCommand("ALTER TABLE w_BDM RENAME TO w_BDM_away;", sqlconn).ExecuteNonQuery()
+                Try
+                    Find(Of ComboBox)(form, "cmbEngine").SelectedIndex = 3
+                Finally
+                    Call New SqlCommand("ALTER TABLE w_BDM_away RENAME TO w_BDM;", sqlconn).ExecuteNonQuery()
+                End Try
+            End Using
+            Assert.True(shown)
         End Using
     End Sub
 
