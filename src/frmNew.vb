@@ -61,10 +61,6 @@ Public Class frmNew
 
             Next
 
-            Dim result As Boolean
-
-            result = True
-
         Catch ex As Exception
 
             MessageBox.Show(ex.Message)
